@@ -470,48 +470,40 @@ break;
 	/// Defines an Event Handler delegate signature for IActiveFormXEvents::OnVerified
 	/// </summary>
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((short)16)]
 	public delegate void IActiveFormXEvents_OnVerifiedEventHandler();
 	/// <summary>
 	/// Defines an Event Handler delegate signature for IActiveFormXEvents::OnBackDate
 	/// </summary>
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((short)16)]
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
 	public delegate void IActiveFormXEvents_OnBackDateEventHandler();
 	/// <summary>
 	/// Defines an Event Handler delegate signature for IActiveFormXEvents::OnRunning
 	/// </summary>
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((short)16)]
 	public delegate void IActiveFormXEvents_OnRunningEventHandler();
 	/// <summary>
 	/// Defines an Event Handler delegate signature for IActiveFormXEvents::OnMissing
 	/// </summary>
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((short)16)]
 	public delegate void IActiveFormXEvents_OnMissingEventHandler();
 	/// <summary>
 	/// Defines an Event Handler delegate signature for IActiveFormXEvents::OnExpired
 	/// </summary>
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((short)16)]
 	public delegate void IActiveFormXEvents_OnExpiredEventHandler();
 	/// <summary>
 	/// Defines an Event Handler delegate signature for IActiveFormXEvents::OnIllegal
 	/// </summary>
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((short)16)]
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
 	public delegate void IActiveFormXEvents_OnIllegalEventHandler();
 	/// <summary>
 	/// Defines an Event Handler delegate signature for IActiveFormXEvents::OnMaxtimes
 	/// </summary>
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((short)16)]
 	public delegate void IActiveFormXEvents_OnMaxtimesEventHandler();
 	/// <summary>
 	/// Defines an Event Handler delegate signature for IActiveFormXEvents::OnRegistered
 	/// </summary>
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((short)16)]
 	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
 	public delegate void IActiveFormXEvents_OnRegisteredEventHandler();
 
@@ -710,5 +702,31 @@ break;
 		[System.Runtime.CompilerServices.MethodImplAttribute(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
 		[System.Runtime.InteropServices.DispIdAttribute(201)]
 		void SetSecurity([System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.BStr)] string Value);
+	}
+
+	/// <summary>
+	/// The events of IActiveFormXEvents as .NET events. The runtime hands every add and remove to
+	/// the event provider named here, which advises the control's connection point.
+	/// </summary>
+	[System.Runtime.InteropServices.ComEventInterfaceAttribute(typeof(VBOLock.IActiveFormXEvents), typeof(VBOLock.IActiveFormXEvents_EventProvider))]
+	[System.Runtime.InteropServices.ComVisibleAttribute(false)]
+	public interface IActiveFormXEvents_Event {
+		event VBOLock.IActiveFormXEvents_OnVerifiedEventHandler OnVerified;
+		event VBOLock.IActiveFormXEvents_OnBackDateEventHandler OnBackDate;
+		event VBOLock.IActiveFormXEvents_OnRunningEventHandler OnRunning;
+		event VBOLock.IActiveFormXEvents_OnMissingEventHandler OnMissing;
+		event VBOLock.IActiveFormXEvents_OnExpiredEventHandler OnExpired;
+		event VBOLock.IActiveFormXEvents_OnIllegalEventHandler OnIllegal;
+		event VBOLock.IActiveFormXEvents_OnMaxtimesEventHandler OnMaxtimes;
+		event VBOLock.IActiveFormXEvents_OnRegisteredEventHandler OnRegistered;
+	}
+
+	/// <summary>
+	/// LockIt, the control's coclass interface: IActiveFormX with the control's events.
+	/// </summary>
+	[System.Runtime.InteropServices.ComImport]
+	[System.Runtime.InteropServices.GuidAttribute("25C9108E-1613-11D3-AA3C-00E0291E4D4F")]
+	[System.Runtime.InteropServices.CoClassAttribute(typeof(VBOLock.LockItClass))]
+	public interface LockIt : VBOLock.IActiveFormX, VBOLock.IActiveFormXEvents_Event {
 	}
 }

@@ -123,5 +123,14 @@ namespace VBOLock
 
 		[DispId(201)]
         public virtual extern void SetSecurity([MarshalAs(UnmanagedType.BStr)] string Value);
+
+        public virtual extern event IActiveFormXEvents_OnVerifiedEventHandler OnVerified;
+        public virtual extern event IActiveFormXEvents_OnBackDateEventHandler OnBackDate;
+        public virtual extern event IActiveFormXEvents_OnRunningEventHandler OnRunning;
+        public virtual extern event IActiveFormXEvents_OnMissingEventHandler OnMissing;
+        public virtual extern event IActiveFormXEvents_OnExpiredEventHandler OnExpired;
+        public virtual extern event IActiveFormXEvents_OnIllegalEventHandler OnIllegal;
+        public virtual extern event IActiveFormXEvents_OnMaxtimesEventHandler OnMaxtimes;
+        public virtual extern event IActiveFormXEvents_OnRegisteredEventHandler OnRegistered;
     }
 }
