@@ -11,14 +11,14 @@ Partial Public Class Steering
     End Sub
 
     Public Sub fillListbox()
-        Dim index As Integer
-        ' index is never assigned, so it stays 0 and reads "Summary Of Loan".
+        Dim index As Integer = tabNavigator.SelectedIndex
         Dim pageText As String = tabNavigator.TabPages(index).Text
         ' Each call adds another unchecked entry, even a repeated title.
         clbTasks.Items.Add(pageText, False)
     End Sub
 
     Private Sub tabNavigator_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabNavigator.SelectedIndexChanged
+        fillListbox()
     End Sub
 
 End Class
