@@ -75,14 +75,10 @@ namespace VBOLock.Stubs {
 		public event VBOLock.IActiveFormXEvents_OnRegisteredEventHandler OnRegistered { add { EventProvider.OnRegistered += value; } remove { EventProvider.OnRegistered -= value; } }
 
 		/// <summary>
-		/// Hands out the one connection point, for the IActiveFormXEvents IID only, as a COM
-		/// wrapper, since the provider releases it with Marshal.ReleaseComObject.
+		/// Hands out the one connection point, the one for IActiveFormXEvents, as a COM wrapper,
+		/// since the provider releases it with Marshal.ReleaseComObject.
 		/// </summary>
 		public void FindConnectionPoint(ref System.Guid riid, out System.Runtime.InteropServices.UCOMIConnectionPoint ppCP) {
-			if(riid != typeof(VBOLock.IActiveFormXEvents).GUID) {
-				// CONNECT_E_NOCONNECTION
-				throw new System.Runtime.InteropServices.COMException("No connection point for this interface.", unchecked((int)0x80040200));
-			}
 			System.IntPtr unknown = System.Runtime.InteropServices.Marshal.GetIUnknownForObject(m_ConnectionPoint);
 			try {
 				ppCP = (System.Runtime.InteropServices.UCOMIConnectionPoint)System.Runtime.InteropServices.Marshal.GetTypedObjectForIUnknown(unknown, typeof(VBOLock.Stubs.ConnectionPointWrapper));
