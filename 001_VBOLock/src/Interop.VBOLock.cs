@@ -1,9 +1,9 @@
 namespace VBOLock {
     /// <summary>
-    /// One sink backs one event subscription. ClassInterfaceType 0 stops a class interface from
-    /// being generated, so COM reaches this object only through IActiveFormXEvents.
+    /// One sink backs one event subscription. ClassInterfaceType.None stops a class interface
+    /// from being generated, so COM reaches this object only through IActiveFormXEvents.
     /// </summary>
-    [System.Runtime.InteropServices.ClassInterfaceAttribute((System.Runtime.InteropServices.ClassInterfaceType)0)]
+    [System.Runtime.InteropServices.ClassInterfaceAttribute(System.Runtime.InteropServices.ClassInterfaceType.None)]
     public sealed class IActiveFormXEvents_SinkHelper : VBOLock.IActiveFormXEvents {
         /// <summary>
         /// The add accessor sets exactly one of these eight delegates and leaves the other seven
@@ -511,12 +511,12 @@ break;
 	/// IActiveFormXEvents
 	/// </summary>
 	[System.Runtime.InteropServices.ComImport]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((short)4096)]
-	[System.Runtime.InteropServices.InterfaceTypeAttribute((short)2)]
+	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable)]
+	[System.Runtime.InteropServices.InterfaceTypeAttribute(System.Runtime.InteropServices.ComInterfaceType.InterfaceIsIDispatch)]
 	[System.Runtime.InteropServices.GuidAttribute("25C91090-1613-11D3-AA3C-00E0291E4D4F")]
 	public interface IActiveFormXEvents {
 		/// <summary>
-		/// InterfaceType 2 makes this a dispatch-only interface, so the control fires these notices
+		/// InterfaceIsIDispatch makes this interface dispatch-only, so the control fires these notices
 		/// by DispId. Changing a DispId stops delivery of that notice, while renaming the method
 		/// does not. These DispIds are numbered separately from those on IActiveFormX, so sharing
 		/// values such as 16 causes no clash.
@@ -558,7 +558,7 @@ break;
 	/// IActiveFormX
 	/// </summary>
 	[System.Runtime.InteropServices.ComImport]
-	[System.Runtime.InteropServices.TypeLibTypeAttribute((short)4160)]
+	[System.Runtime.InteropServices.TypeLibTypeAttribute(System.Runtime.InteropServices.TypeLibTypeFlags.FDispatchable | System.Runtime.InteropServices.TypeLibTypeFlags.FDual)]
 	[System.Runtime.InteropServices.GuidAttribute("25C9108E-1613-11D3-AA3C-00E0291E4D4F")]
 	public interface IActiveFormX {
 		/// <summary>

@@ -23,7 +23,7 @@ namespace VBOLock
     /// Method bodies come from the COM object, so every DispId below must match the component's
     /// type library. Renumbering one makes late-bound calls reach a different member.
     /// </summary>
-    [ComImport, TypeLibType((short)34), Guid("25C91092-1613-11D3-AA3C-00E0291E4D4F"), ClassInterface((short)0), ComSourceInterfaces(typeof(VBOLock.IActiveFormXEvents))]
+    [ComImport, TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl), Guid("25C91092-1613-11D3-AA3C-00E0291E4D4F"), ClassInterface(ClassInterfaceType.None), ComSourceInterfaces(typeof(VBOLock.IActiveFormXEvents))]
     public class LockItClass : IActiveFormX,  LockIt, IActiveFormXEvents_Event
     {
         /// <summary>
