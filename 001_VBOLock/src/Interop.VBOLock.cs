@@ -117,9 +117,9 @@ namespace VBOLock {
         /// connection point, so a fresh subscription re-queries the container.
         /// </summary>
         private void Init() {
-// These bytes are the interface identifier passed to FindConnectionPoint. They must identify the
-// outgoing interface that the sinks implement, or there is no connection point to advise.
-System.Guid eventsGuid = new System.Guid(new byte[] {144, 16, 201, 37, 19, 22, 211, 17, 170, 60, 0, 224, 41, 30, 77, 79});
+// FindConnectionPoint takes the identifier of the outgoing interface that the sinks implement;
+// any other gives no connection point to advise.
+System.Guid eventsGuid = typeof(VBOLock.IActiveFormXEvents).GUID;
 m_ConnectionPointContainer.FindConnectionPoint(ref eventsGuid, out this.m_ConnectionPoint);
 // The list is created together with the connection point, so the two are always null or non-null
 // together.
